@@ -1,3 +1,6 @@
+''' <summary>
+''' Stack viewer; Form1 positions it and writes the T, Z, Y, X and LastX labels.
+''' </summary>
 Public Class Dialog2
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.DialogResult = System.Windows.Forms.DialogResult.OK

@@ -1,0 +1,8 @@
+Namespace My
+    Partial Friend Class MyApplication
+        <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.SK_RPN22.Form1
+        End Sub
+    End Class
+End Namespace
