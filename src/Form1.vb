@@ -123,7 +123,7 @@ Public Class Form1
         My.Computer.FileSystem.GetFiles( _
         My.Computer.FileSystem.CurrentDirectory)
             If Item = My.Computer.FileSystem.CurrentDirectory & _
-            "\PELBEZA-RPN22.ini" Then
+            IO.Path.DirectorySeparatorChar & "PELBEZA-RPN22.ini" Then
                 Ini = True
             End If
         Next
@@ -144,7 +144,7 @@ Public Class Form1
             ' Any error while parsing deletes the file and ends the program, so the next start
             ' falls back to the defaults.
             On Error GoTo LostIniFile
-            txtData.Text = My.Computer.FileSystem.ReadAllText("PELBEZA-RPN22.INI")
+            txtData.Text = My.Computer.FileSystem.ReadAllText("PELBEZA-RPN22.ini")
             Dim Arr(21) As String
             Dim j As Integer
             ' Drops the trailing CR LF that FormClosing writes after the last line.
@@ -208,7 +208,7 @@ Public Class Form1
 LostIniFile:
         ' Runs only after a parse error. End stops the process at once, so the file is not written
         ' again until a later normal close.
-        My.Computer.FileSystem.DeleteFile("PELBEZA-RPN22.INI")
+        My.Computer.FileSystem.DeleteFile("PELBEZA-RPN22.ini")
         MsgBox("PLEASE RE-START", MsgBoxStyle.OkOnly)
         End
     End Sub
@@ -242,7 +242,7 @@ LostIniFile:
         My.Computer.FileSystem.GetFiles( _
             My.Computer.FileSystem.CurrentDirectory)
             If Item = My.Computer.FileSystem.CurrentDirectory & _
-            "\PELBEZA-RPN22.ini" Then
+            IO.Path.DirectorySeparatorChar & "PELBEZA-RPN22.ini" Then
                 Ini = True
             End If
         Next

@@ -19,7 +19,9 @@ Module Harness
                     Try
                         body(f)
                     Finally
-                        If Not f.IsDisposed Then f.Close()
+                        For Each open As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                            open.Close()
+                        Next
                         Application.DoEvents()
                     End Try
                 Catch ex As Exception
@@ -32,12 +34,32 @@ Module Harness
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
+    ''' <summary>Closes the calculator, which saves its state, and starts it again in the same directory.</summary>
+    Public Function Restart(ByVal f As Form1) As Form1
+        f.Close()
+        Application.DoEvents()
+        Dim f2 As Form1 = My.MyProject.Forms.Form1
+        f2.Show()
+        Application.DoEvents()
+        Return f2
+    End Function
+
     ''' <summary>Raises KeyDown on the input box for each key, as the keyboard does.</summary>
     Public Sub Press(ByVal f As Form1, ByVal ParamArray keys() As Keys)
         For Each k As Keys In keys
             Raise(f.InputBuffer, "OnKeyDown", New KeyEventArgs(k))
         Next
     End Sub
+
+    ''' <summary>T, Z, Y, X and LastX as the stack viewer shows them; the viewer is closed again.</summary>
+    Public Function Viewed(ByVal f As Form1) As String
+        Press(f, Keys.V)
+        Dim d As Dialog2 = Application.OpenForms.OfType(Of Dialog2)().Single()
+        Dim shown As String = String.Join(" ", d.lblRegTval.Text, d.lblRegZval.Text, d.lblRegYval.Text,
+                                          d.lblRegXval.Text, d.lblLastXval.Text)
+        Press(f, Keys.V)
+        Return shown
+    End Function
 
     Public Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
         GetType(Control).GetMethod(method, Reflection.BindingFlags.Instance Or
