@@ -29,4 +29,25 @@ Public Class JobTests
                         Assert.Equal("9.00000E+0", f2.Display.Text)
                     End Sub)
     End Sub
+
+    <Fact>
+    Public Sub AboutOpensFromTheTitleAndOkClosesIt()
+        Harness.Run(Sub(f)
+                        ' Clicks Ok once; if the window is still open at the next tick, closes it so the
+                        ' test ends, and fails.
+                        Dim clicks As Integer = 0
+                        Dim clicker As New Timer With {.Interval = 50}
+                        AddHandler clicker.Tick, Sub()
+                                                     Dim about As Dialog1 = Application.OpenForms.OfType(Of Dialog1)().Single()
+                                                     clicks += 1
+                                                     If clicks = 1 Then about.ButtonItalic.PerformClick() Else about.Close()
+                                                 End Sub
+                        clicker.Start()
+                        Raise(f.lblTitle, "OnClick", EventArgs.Empty)
+                        clicker.Stop()
+                        Assert.Equal(1, clicks)
+                        Press(f, Keys.D7)
+                        Assert.Equal("7_", f.Display.Text)
+                    End Sub)
+    End Sub
 End Class
