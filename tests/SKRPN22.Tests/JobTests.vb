@@ -46,6 +46,7 @@ Public Class JobTests
                         Raise(f.lblTitle, "OnClick", EventArgs.Empty)
                         clicker.Stop()
                         Assert.Equal(1, clicks)
+                        Assert.True(f.InputBuffer.Focused)
                         Press(f, Keys.D7)
                         Assert.Equal("7_", f.Display.Text)
                     End Sub)
