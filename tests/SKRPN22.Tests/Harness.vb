@@ -61,6 +61,19 @@ Module Harness
         Return shown
     End Function
 
+    ''' <summary>Types digits, "." and "e" through the key handler.</summary>
+    Public Sub Type(ByVal f As Form1, ByVal text As String)
+        For Each c As Char In text
+            Press(f, If(c = "."c, Keys.OemPeriod, If(c = "e"c, Keys.E, Keys.D0 + AscW(c) - AscW("0"c))))
+        Next
+    End Sub
+
+    ''' <summary>Gives the calculator the X input focus, which SendKeys needs where no window manager runs.</summary>
+    Public Sub Focus(ByVal f As Form1)
+        Diagnostics.Process.Start("xdotool", "windowfocus --sync " & f.Handle.ToInt64()).WaitForExit()
+        Application.DoEvents()
+    End Sub
+
     Public Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
         GetType(Control).GetMethod(method, Reflection.BindingFlags.Instance Or
             Reflection.BindingFlags.NonPublic).Invoke(c, New Object() {e})
