@@ -138,11 +138,13 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub RoundModeRoundsResultsToTheShownDecimals()
+    Public Sub RoundModeRoundsResultsToTheShownDecimalsAndNormalModeDoesNot()
         Harness.Run(Sub(f)
                         f.DecSpace.Value = 2
-                        f.cmbRoundMode.Text = "RND"
                         Type(f, "2.345") : Press(f, Keys.Enter) : Type(f, "0") : Press(f, Keys.Add)
+                        Assert.EndsWith("2.34500000000000 0.00000000000000", Viewed(f))
+                        f.cmbRoundMode.Text = "RND"
+                        Type(f, "0") : Press(f, Keys.Add)
                         Assert.EndsWith("2.35000000000000 0.00000000000000", Viewed(f))
                     End Sub)
     End Sub
