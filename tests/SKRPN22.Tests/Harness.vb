@@ -23,6 +23,8 @@ Module Harness
                             open.Close()
                         Next
                         Application.DoEvents()
+                        IO.Directory.SetCurrentDirectory(IO.Path.GetTempPath())
+                        IO.Directory.Delete(dir, True)
                     End Try
                 Catch ex As Exception
                     failure = ex

@@ -158,4 +158,25 @@ Public Class RuleTests
                         Assert.Equal("3.14159265358979", LastXShown(f))
                     End Sub)
     End Sub
+
+    <Fact>
+    Public Sub AnUnreadableSettingsFileIsDeletedAndTheProgramEndsAfterItsMessage()
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        IO.Directory.CreateDirectory(dir)
+        IO.File.WriteAllText(IO.Path.Combine(dir, "PELBEZA-RPN22.ini"), "garbage" & vbCrLf)
+        Dim program As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo(
+            "mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SKRPN22.exe") & """") With {.WorkingDirectory = dir, .UseShellExecute = False})
+        ' The message box is the only window titled with the program's name; Return answers it.
+        Dim answer As Diagnostics.Process = Diagnostics.Process.Start("xdotool",
+            "search --sync --name ^SKRPN22$ windowfocus --sync key Return")
+        Try
+            Assert.True(answer.WaitForExit(30000))
+            Assert.True(program.WaitForExit(30000))
+            Assert.False(IO.File.Exists(IO.Path.Combine(dir, "PELBEZA-RPN22.ini")))
+        Finally
+            If Not answer.HasExited Then answer.Kill()
+            If Not program.HasExited Then program.Kill()
+            IO.Directory.Delete(dir, True)
+        End Try
+    End Sub
 End Class
