@@ -55,8 +55,8 @@ Public Class JobTests
     <Fact>
     Public Sub NumberEntryShowsDigitsPointCommasAndSign()
         Harness.Run(Sub(f)
-                        Type(f, "1234.5")
-                        Press(f, Keys.OemMinus)
+                        Type(f, "123")
+                        Press(f, Keys.NumPad4, Keys.Decimal, Keys.NumPad5, Keys.OemMinus)
                         Assert.Equal("-1,234.5_", f.Display.Text)
                     End Sub)
     End Sub
