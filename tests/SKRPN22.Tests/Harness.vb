@@ -10,12 +10,9 @@ Module Harness
         Dim t As New Threading.Thread(
             Sub()
                 Try
-                    Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
-                    IO.Directory.CreateDirectory(dir)
+                    Dim dir As String = EmptyDirectory()
                     IO.Directory.SetCurrentDirectory(dir)
-                    Dim f As Form1 = My.MyProject.Forms.Form1
-                    f.Show()
-                    Application.DoEvents()
+                    Dim f As Form1 = Shown()
                     Try
                         body(f)
                     Finally
@@ -40,10 +37,22 @@ Module Harness
     Public Function Restart(ByVal f As Form1) As Form1
         f.Close()
         Application.DoEvents()
-        Dim f2 As Form1 = My.MyProject.Forms.Form1
-        f2.Show()
+        Return Shown()
+    End Function
+
+    ''' <summary>Shows the program's Form1 default instance, which loads the settings file.</summary>
+    Private Function Shown() As Form1
+        Dim f As Form1 = My.MyProject.Forms.Form1
+        f.Show()
         Application.DoEvents()
-        Return f2
+        Return f
+    End Function
+
+    ''' <summary>A new, empty directory under the system's temporary folder.</summary>
+    Public Function EmptyDirectory() As String
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        IO.Directory.CreateDirectory(dir)
+        Return dir
     End Function
 
     ''' <summary>Raises KeyDown on the input box for each key, as the keyboard does.</summary>

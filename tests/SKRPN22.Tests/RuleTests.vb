@@ -161,8 +161,7 @@ Public Class RuleTests
 
     <Fact>
     Public Sub AnUnreadableSettingsFileIsDeletedAndTheProgramEndsAfterItsMessage()
-        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
-        IO.Directory.CreateDirectory(dir)
+        Dim dir As String = EmptyDirectory()
         IO.File.WriteAllText(IO.Path.Combine(dir, "PELBEZA-RPN22.ini"), "garbage" & vbCrLf)
         Dim program As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo(
             "mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SKRPN22.exe") & """") With {.WorkingDirectory = dir, .UseShellExecute = False})
