@@ -275,7 +275,6 @@ LostIniFile:
                     If DecFlag = False Then
                         DecimalPlace = DigitCounter
                         DecFlag = True
-                        EnterKeyFlag = False
                     End If
                     WriteDisplay("DECIMAL")
                     EnterKeyFlag = False
@@ -320,6 +319,7 @@ LostIniFile:
                         ExpString(i) = 0
                     Next
                     WriteDisplay("SCI")
+                    EnterKeyFlag = False
                 End If
             End If
             ' NumTrap also returns 0 for non-digit keys. Check NumberEntered or ExpEntered, not

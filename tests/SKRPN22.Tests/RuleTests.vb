@@ -26,6 +26,16 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub APointOrAnEThatStartsAnEntryLiftsTheResultOnce()
+        Harness.Run(Sub(f)
+                        Press(f, Keys.D2, Keys.Enter, Keys.D3, Keys.Add, Keys.OemPeriod, Keys.D5, Keys.Add)
+                        Assert.Equal("5.500", f.Display.Text)
+                        Press(f, Keys.D2, Keys.Enter, Keys.D3, Keys.Add, Keys.E, Keys.D2, Keys.Add)
+                        Assert.Equal("105.000", f.Display.Text)
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ExponentEntryTakesASignAndTwoDigitsWithinDecimalsRange()
         Harness.Run(Sub(f)
                         Type(f, "1.5e2")
