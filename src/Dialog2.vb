@@ -13,8 +13,9 @@ Public Class Dialog2
     End Sub
 
     Private Sub Dialog2_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
-        ' Runs on every close, resetting the show-registers button colour and returning keyboard
-        ' focus to the main input buffer.
+        ' Runs on every close, resetting the show-registers flag and button colour and returning
+        ' keyboard focus to the main input buffer.
+        Form1.RegViewFlag = False
         Form1.btnShowReg.ForeColor = Color.DodgerBlue
         Form1.InputBuffer.Focus()
     End Sub

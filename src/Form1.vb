@@ -89,7 +89,7 @@ Public Class Form1
     Dim RecallFlag As Integer
     Dim RecallOpFlag As Integer
     Dim CopyFlag As Boolean
-    Dim RegViewFlag As Boolean
+    Friend RegViewFlag As Boolean
 #Region "FORM_LOAD-UNLOAD"
     ''' <summary>
     ''' Restores settings and the stack from the settings file in the current directory. When the

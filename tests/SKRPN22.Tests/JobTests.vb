@@ -180,6 +180,8 @@ Public Class JobTests
                         Assert.Equal(Drawing.Color.Red, f.btnShowReg.ForeColor)
                         d.Close()
                         Assert.Equal(Drawing.Color.DodgerBlue, f.btnShowReg.ForeColor)
+                        Press(f, Keys.V)
+                        Assert.Single(Application.OpenForms.OfType(Of Dialog2)())
                     End Sub)
     End Sub
 
