@@ -258,9 +258,9 @@ LostIniFile:
 
 #Region "KEY_INPUT_HANDLE"
     ''' <summary>
-    ''' Single entry point for both keyboard and on-screen keys; the on-screen keys arrive through
-    ''' SendKeys. While STO or RCL is waiting for a register, every key goes to the register branch
-    ''' instead.
+    ''' Single entry point for both keyboard and on-screen keys; the on-screen + - x / keys call it
+    ''' directly and the other on-screen keys arrive through SendKeys. While STO or RCL is waiting
+    ''' for a register, every key goes to the register branch instead.
     ''' </summary>
     Private Sub Form_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
     Handles InputBuffer.KeyDown
@@ -485,6 +485,7 @@ LostIniFile:
                 CopyFlag = True
                 SCIEntryModeFlag = False
                 ExecCopy()
+                e.Handled = True
             End If
 
         Else
@@ -1879,25 +1880,25 @@ Overflow:
     End Sub
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         InputBuffer.Focus()
-        SendKeys.Send("{ADD}")
+        Form_KeyDown(InputBuffer, New KeyEventArgs(Keys.Add))
         InputBuffer.Text = ""
         InputBuffer.Focus()
     End Sub
     Private Sub btnSubtract_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubtract.Click
         InputBuffer.Focus()
-        SendKeys.Send("{SUBTRACT}")
+        Form_KeyDown(InputBuffer, New KeyEventArgs(Keys.Subtract))
         InputBuffer.Text = ""
         InputBuffer.Focus()
     End Sub
     Private Sub btnMultiply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMultiply.Click
         InputBuffer.Focus()
-        SendKeys.Send("{MULTIPLY}")
+        Form_KeyDown(InputBuffer, New KeyEventArgs(Keys.Multiply))
         InputBuffer.Text = ""
         InputBuffer.Focus()
     End Sub
     Private Sub btnDivide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDivide.Click
         InputBuffer.Focus()
-        SendKeys.Send("{DIVIDE}")
+        Form_KeyDown(InputBuffer, New KeyEventArgs(Keys.Divide))
         InputBuffer.Text = ""
         InputBuffer.Focus()
     End Sub

@@ -164,6 +164,19 @@ Public Class JobTests
                         f.btnEnter.PerformClick()
                         f.btnF3.PerformClick()
                         Assert.Equal("1,001,000.250", f.Display.Text)
+                        Press(f, Keys.D7, Keys.Enter, Keys.D4) : f.btnAdd.PerformClick()
+                        Assert.Equal("11.000", f.Display.Text)
+                        Press(f, Keys.D2) : f.btnSubtract.PerformClick()
+                        Press(f, Keys.D3) : f.btnMultiply.PerformClick()
+                        Press(f, Keys.D9) : f.btnDivide.PerformClick()
+                        Assert.Equal("3.000", f.Display.Text)
+                        Press(f, Keys.S, Keys.D6)
+                        For Each key As Button In {f.btnSTO, f.btnAdd, f.btnKey6}
+                            key.PerformClick()
+                            Application.DoEvents()
+                        Next
+                        Press(f, Keys.R, Keys.D6)
+                        Assert.Equal("6.000", f.Display.Text)
                         f.btnKeyPad.PerformClick()
                         Assert.Equal(hidden, f.Height)
                     End Sub)
@@ -189,9 +202,11 @@ Public Class JobTests
     Public Sub CopyEntersTheTypedNumberAndPutsXOnTheClipboard()
         Harness.Run(Sub(f)
                         Type(f, "12.5")
-                        Press(f, Keys.Insert Or Keys.Control)
-                        Assert.Equal("12.5", Clipboard.GetText())
+                        Focus(f)
+                        Diagnostics.Process.Start("xdotool", "key --clearmodifiers ctrl+Insert").WaitForExit()
+                        Application.DoEvents()
                         Assert.Equal("12.500", f.Display.Text)
+                        Assert.Equal("12.5", Clipboard.GetText())
                     End Sub)
     End Sub
 
