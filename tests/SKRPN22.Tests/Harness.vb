@@ -79,6 +79,14 @@ Module Harness
         Next
     End Sub
 
+    ''' <summary>Clicks each button in turn, letting the keystrokes it sends arrive before the next.</summary>
+    Public Sub Click(ByVal ParamArray buttons() As Button)
+        For Each key As Button In buttons
+            key.PerformClick()
+            Application.DoEvents()
+        Next
+    End Sub
+
     ''' <summary>Gives the calculator the X input focus, which SendKeys needs where no window manager runs.</summary>
     Public Sub Focus(ByVal f As Form1)
         Diagnostics.Process.Start("xdotool", "windowfocus --sync " & f.Handle.ToInt64()).WaitForExit()

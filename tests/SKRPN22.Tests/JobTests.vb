@@ -156,10 +156,7 @@ Public Class JobTests
                         Press(f, Keys.K)
                         Assert.True(f.Height > hidden)
                         Focus(f)
-                        For Each key As Button In {f.btnKey1, f.btnKey000, f.btnKeyDec, f.btnKey5, f.btnSignChange}
-                            key.PerformClick()
-                            Application.DoEvents()
-                        Next
+                        Click(f.btnKey1, f.btnKey000, f.btnKeyDec, f.btnKey5, f.btnSignChange)
                         Assert.Equal("-1,000.5_", f.Display.Text)
                         f.btnEnter.PerformClick()
                         f.btnF3.PerformClick()
@@ -171,10 +168,7 @@ Public Class JobTests
                         Press(f, Keys.D9) : f.btnDivide.PerformClick()
                         Assert.Equal("3.000", f.Display.Text)
                         Press(f, Keys.S, Keys.D6)
-                        For Each key As Button In {f.btnSTO, f.btnAdd, f.btnKey6}
-                            key.PerformClick()
-                            Application.DoEvents()
-                        Next
+                        Click(f.btnSTO, f.btnAdd, f.btnKey6)
                         Press(f, Keys.R, Keys.D6)
                         Assert.Equal("6.000", f.Display.Text)
                         f.btnKeyPad.PerformClick()
