@@ -376,10 +376,13 @@ LostIniFile:
                         If EnterKeyFlag = False Then
                             ' Example: "12.5" has DigitCounter 3 and DecimalPlace 2. One Backspace
                             ' leaves 2 digits, which equals DecimalPlace, so the point is removed
-                            ' too and "12" remains.
+                            ' too and "12" remains. A point typed last is removed alone:
+                            ' "57." gives "57".
                             Select Case DigitCounter
                                 Case Is > 0
-                                    DigitCounter = DigitCounter - 1
+                                    If DecFlag = False Or DigitCounter > DecimalPlace Then
+                                        DigitCounter = DigitCounter - 1
+                                    End If
                                     If DigitCounter = DecimalPlace Then
                                         DecFlag = False
                                         DecimalPlace = DigitCounter

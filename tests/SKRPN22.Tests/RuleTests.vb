@@ -73,6 +73,12 @@ Public Class RuleTests
                         Press(f, Keys.Enter, Keys.Back)
                         Assert.Equal("0.000", f.Display.Text)
                         Assert.StartsWith("0.00000000000000 0.00000000000000 7.00000000000000 0.00000000000000", Viewed(f))
+                        Type(f, "57.")
+                        Press(f, Keys.Back)
+                        Assert.Equal("57_", f.Display.Text)
+                        Assert.Equal("57.00000000000000", Viewed(f).Split(" "c)(3))
+                        Press(f, Keys.Back)
+                        Assert.Equal("5_", f.Display.Text)
                     End Sub)
     End Sub
 
