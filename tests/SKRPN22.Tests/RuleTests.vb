@@ -181,9 +181,9 @@ Public Class RuleTests
         IO.File.WriteAllText(IO.Path.Combine(dir, "PELBEZA-RPN22.ini"), "garbage" & vbCrLf)
         Dim program As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo(
             "mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SKRPN22.exe") & """") With {.WorkingDirectory = dir, .UseShellExecute = False})
-        ' The message box is the only window titled with the program's name; Return answers it.
+        ' The message box is the only shown window titled with the program's name; Return answers it.
         Dim answer As Diagnostics.Process = Diagnostics.Process.Start("xdotool",
-            "search --sync --name ^SKRPN22$ windowfocus --sync key Return")
+            "search --sync --onlyvisible --name ^SKRPN22$ windowfocus --sync key Return")
         Try
             Assert.True(answer.WaitForExit(30000))
             Assert.True(program.WaitForExit(30000))
