@@ -885,7 +885,7 @@ Overflow:
     Public Function ShowResult() As Boolean
         Dim n As Integer
         Dim CheckDec As Decimal
-        Dim Rdecimal As Decimal
+        Dim Rdecimal As Double
         Dim BufXNum As Decimal
         Dim DecSpaceNum As Decimal
         Dim DisplayBuffer As String

@@ -131,6 +131,10 @@ Public Class RuleTests
     Public Sub EngCarriesToTheNextGroupHandlesSmallNumbersAndCapsDecimals()
         Harness.Run(Sub(f)
                         f.cmbDisplayMode.Text = "ENG"
+                        Type(f, "1e27") : Press(f, Keys.Enter)
+                        Assert.Equal("1.000E+27", f.Display.Text)
+                        Type(f, "1e") : Press(f, Keys.OemMinus) : Type(f, "27") : Press(f, Keys.Enter)
+                        Assert.Equal("1.000E-27", f.Display.Text)
                         Type(f, "999999") : Press(f, Keys.Enter)
                         Assert.Equal("1.000E+6", f.Display.Text)
                         Type(f, "0.5") : Press(f, Keys.Enter)
