@@ -1446,8 +1446,8 @@ Overflow:
     End Function
 
     ''' <summary>
-    ''' Does the same copy as Store but leaves EnterKeyFlag True. The key handler takes the register
-    ''' digit.
+    ''' Does the same copy as Store, without its lift, and leaves EnterKeyFlag True. The key
+    ''' handler takes the register digit and lifts the stack once.
     ''' </summary>
     Public Function Recall() As Boolean
         Display.Text = "RCL _"
@@ -1457,9 +1457,6 @@ Overflow:
             EnterKeyFlag = True
         ElseIf EnterKeyFlag = True Then
             LastX = RegX
-            RegT = RegZ
-            RegZ = RegY
-            RegY = RegX
             RegX = BufX
             EnterKeyFlag = True
         End If

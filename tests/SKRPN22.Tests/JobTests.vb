@@ -118,6 +118,9 @@ Public Class JobTests
                         Assert.Equal("7.000", f.Display.Text)
                         Press(f, Keys.R, Keys.Multiply, Keys.D3)
                         Assert.Equal("49.000", f.Display.Text)
+                        ' Recall after a result lifts the stack once.
+                        Press(f, Keys.R, Keys.D3)
+                        Assert.Equal(String.Join(" ", {"0", "2", "49", "7", "49"}.Select(Function(v) v & ".00000000000000")), Viewed(f))
                     End Sub)
     End Sub
 
