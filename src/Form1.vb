@@ -1172,14 +1172,15 @@ Overflow:
     End Function
 
     ''' <summary>
-    ''' Copies X into Y without changing X or EnterKeyFlag. After a typed number the flag is already
-    ''' False, so the next number overwrites the copy in X instead of lifting again.
+    ''' Copies X into Y without changing X, and clears EnterKeyFlag, so the next number overwrites
+    ''' the copy in X instead of lifting again.
     ''' </summary>
     Public Function ExecEnter() As Boolean
         If OverFlowFlag = False Then
             RegT = RegZ
             RegZ = RegY
             RegY = RegX
+            EnterKeyFlag = False
             ShowResult()
         End If
     End Function

@@ -68,6 +68,9 @@ Public Class JobTests
                         Assert.Equal("15.000", f.Display.Text)
                         Press(f, Keys.D4, Keys.Subtract, Keys.D2, Keys.Multiply, Keys.D4, Keys.Divide)
                         Assert.Equal("5.500", f.Display.Text)
+                        ' The number typed after Enter overwrites the copy in X, so Y is 0 again after x.
+                        Press(f, Keys.Enter, Keys.D2, Keys.Multiply, Keys.Add)
+                        Assert.Equal("11.000", f.Display.Text)
                     End Sub)
     End Sub
 
