@@ -225,15 +225,16 @@ LostIniFile:
         txtData.Text = txtData.Text & vbNewLine & "RoundingMode=" & cmbRoundMode.Text
         txtData.Text = txtData.Text & vbNewLine & "DecimalSpaces=" & DecSpace.Value.ToString
         txtData.Text = txtData.Text & vbNewLine & "KeyPad=" & KeyPadFlag.ToString
-        ' Fourteen decimals are written, so any digits beyond that are lost across a restart.
-        txtData.Text = txtData.Text & vbNewLine & "RX=" & Format(RegX, "0.00000000000000")
-        txtData.Text = txtData.Text & vbNewLine & "RY=" & Format(RegY, "0.00000000000000")
-        txtData.Text = txtData.Text & vbNewLine & "RZ=" & Format(RegZ, "0.00000000000000")
-        txtData.Text = txtData.Text & vbNewLine & "RT=" & Format(RegT, "0.00000000000000")
-        txtData.Text = txtData.Text & vbNewLine & "LX=" & Format(LastX, "0.00000000000000")
+        ' Fourteen decimals are written, so any digits beyond that are lost across a restart. The
+        ' point is always a period, the only one that Val in Form1_Load reads.
+        txtData.Text = txtData.Text & vbNewLine & "RX=" & RegX.ToString("0.00000000000000", Globalization.CultureInfo.InvariantCulture)
+        txtData.Text = txtData.Text & vbNewLine & "RY=" & RegY.ToString("0.00000000000000", Globalization.CultureInfo.InvariantCulture)
+        txtData.Text = txtData.Text & vbNewLine & "RZ=" & RegZ.ToString("0.00000000000000", Globalization.CultureInfo.InvariantCulture)
+        txtData.Text = txtData.Text & vbNewLine & "RT=" & RegT.ToString("0.00000000000000", Globalization.CultureInfo.InvariantCulture)
+        txtData.Text = txtData.Text & vbNewLine & "LX=" & LastX.ToString("0.00000000000000", Globalization.CultureInfo.InvariantCulture)
         For i = 0 To 9
             txtData.Text = txtData.Text & vbNewLine & "R" & i & "=" & _
-            Format(Register(i), "0.00000000000000")
+            Register(i).ToString("0.00000000000000", Globalization.CultureInfo.InvariantCulture)
         Next
         ' Form1_Load strips this trailing line break before splitting the text.
         txtData.Text = txtData.Text & vbNewLine

@@ -12,6 +12,8 @@ Public Class JobTests
     <Fact>
     Public Sub ClosingSavesWhatTheNextStartRestores()
         Harness.Run(Sub(f)
+                        ' A culture whose decimal separator is a comma.
+                        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
                         Press(f, Keys.D1, Keys.Enter, Keys.D2, Keys.Enter, Keys.D3, Keys.Enter, Keys.D4,
                               Keys.Enter, Keys.D5, Keys.Add, Keys.S, Keys.D4, Keys.D6, Keys.Decimal, Keys.D5)
                         f.cmbDisplayMode.Text = "SCI"
@@ -20,13 +22,13 @@ Public Class JobTests
                         f.Location = New Drawing.Point(40, 50)
                         Dim stack As String = Viewed(f)
                         Dim f2 As Form1 = Restart(f)
-                        Assert.Equal("6.50000E+0", f2.Display.Text)
+                        Assert.Equal("6,50000E+0", f2.Display.Text)
                         Assert.Equal(5D, f2.DecSpace.Value)
                         Assert.Equal(New Drawing.Point(40, 50), f2.Location)
                         Assert.Equal(347, f2.Height)
                         Assert.Equal(stack, Viewed(f2))
                         Press(f2, Keys.R, Keys.D4)
-                        Assert.Equal("9.00000E+0", f2.Display.Text)
+                        Assert.Equal("9,00000E+0", f2.Display.Text)
                     End Sub)
     End Sub
 
