@@ -316,6 +316,7 @@ LostIniFile:
                     ExpEntered = False
                     NumDigits = DigitCounter
                     ExpDigits = 0
+                    ExpFullFlag = False
                     For i = 0 To 2
                         ExpString(i) = 0
                     Next
@@ -826,7 +827,7 @@ LostIniFile:
                 KEYVAL = KEYVAL * 10 + NumString(k)
             Next k
             For k = DecimalPlace + 1 To DigitCounter
-                KEYVAL = KEYVAL + (NumString(k)) / (10 ^ (k - DecimalPlace))
+                KEYVAL = KEYVAL + (NumString(k)) / CDec(10 ^ (k - DecimalPlace))
             Next
         ElseIf SCIEntryModeFlag = True Then
             For k = 1 To DecimalPlace
@@ -834,7 +835,7 @@ LostIniFile:
             Next k
             NumDigitsNum = NumDigits
             For k = DecimalPlace + 1 To NumDigitsNum
-                KEYVAL = KEYVAL + (NumString(k)) / (10 ^ (k - DecimalPlace))
+                KEYVAL = KEYVAL + (NumString(k)) / CDec(10 ^ (k - DecimalPlace))
             Next
             ExpDigitsNum = ExpDigits
             For k = 1 To ExpDigitsNum
@@ -852,7 +853,7 @@ LostIniFile:
             ElseIf ExpMinusSignFlag = True Then
                 EXPVAL = 0 - EXPVAL
             End If
-            KEYVAL = KEYVAL * 10 ^ EXPVAL
+            KEYVAL = KEYVAL * CDec(10 ^ EXPVAL)
         End If
         If MinusSignFlag = False Then
             BufX = KEYVAL
@@ -1511,7 +1512,8 @@ Overflow:
 
     ''' <summary>
     ''' Combines X with Register(RegN) in place; unlike plain recall, the stack does not lift. LastX
-    ''' takes the old X, and on overflow X is restored.
+    ''' takes the old X, and on overflow X is restored. A zero register as divisor shows a message
+    ''' and leaves X unchanged.
     ''' </summary>
     Public Function RecallOp(ByVal RegN As Decimal, ByVal Num As Decimal, ByVal Op As Integer) As Boolean
         On Error GoTo Overflow
@@ -1531,12 +1533,13 @@ Overflow:
                 End If
             Case 4
                 If OverFlowFlag = False Then
-                    If Num <> 0 Then
+                    If Register(RegN) <> 0 Then
                         RegX = Num / Register(RegN)
+                    Else
+                        Display.Text = "Division by ZERO!"
+                        EnterKeyFlag = True
+                        Exit Function
                     End If
-                Else
-                    Display.Text = "Division by ZERO!"
-                    EnterKeyFlag = True
                 End If
         End Select
         LastX = Num
@@ -1759,6 +1762,7 @@ Overflow:
     Private Sub cmbDisplayMode_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDisplayMode.TextChanged
         If FormLoadFlag = True Then
             FormLoadFlag = False
+            DisplayModeInitialiseFlag = False
             InputBuffer.Focus()
         ElseIf DisplayModeInitialiseFlag = True Then
             DisplayModeInitialiseFlag = False
