@@ -23,7 +23,7 @@ Partial Class Dialog1
         Me.lblTitle = New System.Windows.Forms.Label
         Me.lblTitle2 = New System.Windows.Forms.Label
         Me.lblTitle3 = New System.Windows.Forms.Label
-        Me.ButtonItalic = New System.Windows.Forms.Button
+        Me.btnOk = New System.Windows.Forms.Button
         Me.lblTitle4 = New System.Windows.Forms.Label
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
         Me.lblVeltenorWebsite = New System.Windows.Forms.LinkLabel
@@ -66,15 +66,15 @@ Partial Class Dialog1
         Me.lblTitle3.TabIndex = 22
         Me.lblTitle3.Text = "Version_Beta.0.1"
         '
-        'ButtonItalic
+        'btnOk
         '
-        Me.ButtonItalic.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.ButtonItalic.Location = New System.Drawing.Point(128, 179)
-        Me.ButtonItalic.Name = "ButtonItalic"
-        Me.ButtonItalic.Size = New System.Drawing.Size(54, 23)
-        Me.ButtonItalic.TabIndex = 23
-        Me.ButtonItalic.Text = "Ok"
-        Me.ButtonItalic.UseVisualStyleBackColor = True
+        Me.btnOk.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.btnOk.Location = New System.Drawing.Point(128, 179)
+        Me.btnOk.Name = "btnOk"
+        Me.btnOk.Size = New System.Drawing.Size(54, 23)
+        Me.btnOk.TabIndex = 23
+        Me.btnOk.Text = "Ok"
+        Me.btnOk.UseVisualStyleBackColor = True
         '
         'lblTitle4
         '
@@ -121,7 +121,7 @@ Partial Class Dialog1
         Me.Controls.Add(Me.lblVeltenorWebsite)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.lblTitle4)
-        Me.Controls.Add(Me.ButtonItalic)
+        Me.Controls.Add(Me.btnOk)
         Me.Controls.Add(Me.lblTitle2)
         Me.Controls.Add(Me.lblTitle3)
         Me.Controls.Add(Me.lblTitle)
@@ -141,7 +141,7 @@ Partial Class Dialog1
     Friend WithEvents lblTitle As System.Windows.Forms.Label
     Friend WithEvents lblTitle2 As System.Windows.Forms.Label
     Friend WithEvents lblTitle3 As System.Windows.Forms.Label
-    Friend WithEvents ButtonItalic As System.Windows.Forms.Button
+    Friend WithEvents btnOk As System.Windows.Forms.Button
     Friend WithEvents lblTitle4 As System.Windows.Forms.Label
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents lblVeltenorWebsite As System.Windows.Forms.LinkLabel

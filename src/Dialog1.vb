@@ -2,7 +2,7 @@
 ''' Borderless topmost window opened modally from the calculator's title label.
 ''' </summary>
 Public Class Dialog1
-    Private Sub ButtonItalic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItalic.Click
+    Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
         Form1.InputBuffer.Focus()

@@ -42,7 +42,7 @@ Public Class JobTests
                         AddHandler clicker.Tick, Sub()
                                                      Dim about As Dialog1 = Application.OpenForms.OfType(Of Dialog1)().Single()
                                                      clicks += 1
-                                                     If clicks = 1 Then about.ButtonItalic.PerformClick() Else about.Close()
+                                                     If clicks = 1 Then about.btnOk.PerformClick() Else about.Close()
                                                  End Sub
                         clicker.Start()
                         Raise(f.lblTitle, "OnClick", EventArgs.Empty)
