@@ -5,7 +5,6 @@
 ''' </summary>
 Public Class Form1
     Dim i As Integer
-    Dim s As String
     Dim RegX As Decimal
     Dim RegY As Decimal
     Dim RegZ As Decimal
@@ -253,7 +252,6 @@ LostIniFile:
             s.Close()
         End If
         My.Computer.FileSystem.WriteAllText("PELBEZA-RPN22.ini", txtData.Text, False)
-        Dim Debug As String = My.Computer.FileSystem.ReadAllText("PELBEZA-RPN22.ini")
     End Sub
 #End Region
 
