@@ -622,7 +622,7 @@ LostIniFile:
         ExpMinusSignFlag = False
         ExpEntered = False
         OverFlowFlag = False
-        For i As Integer = 0 To 18
+        For i As Integer = 0 To DisplayDigits
             NumString(i) = 0
         Next
         For i As Integer = 0 To 2
@@ -780,7 +780,7 @@ LostIniFile:
 
         ' Trap 10 keys
         If ki.KeyCode >= Keys.D0 And ki.KeyCode <= Keys.D9 Then ' Upper KEYS
-            NumTrap = ki.KeyCode - 48
+            NumTrap = ki.KeyCode - Keys.D0
             If SCIEntryModeFlag = False Then
                 NumberEntered = True
             ElseIf SCIEntryModeFlag = True Then
@@ -788,7 +788,7 @@ LostIniFile:
             End If
         End If
         If ki.KeyCode >= Keys.NumPad0 And ki.KeyCode <= Keys.NumPad9 Then ' Number PAD
-            NumTrap = ki.KeyCode - 96
+            NumTrap = ki.KeyCode - Keys.NumPad0
             If SCIEntryModeFlag = False Then
                 NumberEntered = True
             ElseIf SCIEntryModeFlag = True Then
@@ -1571,7 +1571,7 @@ Overflow:
 #Region "EXTENDED_REGISTERS_KEYS"
     Public Function PI() As Boolean
         ' Pushed like a typed number: the stack lifts and LastX takes the old X.
-        BufX = 3.14159265358979D
+        BufX = Math.PI
         If cmbRoundMode.Text = "RND" Then
             BufX = ExecRound()
         End If
