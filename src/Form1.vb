@@ -264,7 +264,6 @@ LostIniFile:
     Private Sub Form_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
     Handles InputBuffer.KeyDown
         Dim Num As Decimal
-        Dim ExpDigitsNum As Integer
         ' Store/Recall Flag
         If StoreFlag + RecallFlag = 0 Then
             ' Variable Input Sequence
@@ -351,9 +350,8 @@ LostIniFile:
             ElseIf SCIEntryModeFlag = True Then
                 If ExpEntered = True Then
                     ExpDigits = ExpDigits + 1
-                    ExpDigitsNum = ExpDigits
                     ' Accepts at most two exponent digits; a third is dropped.
-                    Select Case ExpDigitsNum
+                    Select Case ExpDigits
                         Case Is < 2
                             ExpFullFlag = False
                             ExpString(ExpDigits) = Num
@@ -638,8 +636,6 @@ LostIniFile:
 
         Dim DisplayBuffer As String = ""
         Dim Divider As Integer
-        Dim NumDigitsNum As Integer
-        Dim ExpDigitsNum As Integer
         Dim DigitsBuffer As String = ""
         Dim CommaNo As Integer
         Dim DividerTimes As Integer
@@ -649,10 +645,9 @@ LostIniFile:
         Dim k As Integer
 
         If SCIEntryModeFlag = False Then
-            NumDigitsNum = DigitCounter
-            Select Case NumDigitsNum
+            Select Case DigitCounter
                 Case Is <> 0
-                    For k = 1 To NumDigitsNum
+                    For k = 1 To DigitCounter
                         DigitsBuffer = DigitsBuffer & CStr(NumString(k))
                     Next
                 Case 0
@@ -697,10 +692,9 @@ LostIniFile:
             ' Keeps X equal to what is shown after every key.
             OverFlowFlag = CalcBufXfromKeyInput()
         ElseIf SCIEntryModeFlag = True Then
-            NumDigitsNum = NumDigits
-            Select Case NumDigitsNum
+            Select Case NumDigits
                 Case Is <> 0
-                    For k = 1 To NumDigitsNum
+                    For k = 1 To NumDigits
                         DigitsBuffer = DigitsBuffer & CStr(NumString(k))
                     Next
                 ' An exponent typed with no mantissa digits uses 1, so "E5" means 1E+5.
@@ -741,10 +735,9 @@ LostIniFile:
             ElseIf ExpMinusSignFlag = True Then
                 DisplayBuffer = DisplayBuffer & "E-"
             End If
-            ExpDigitsNum = ExpDigits
-            Select Case ExpDigitsNum
+            Select Case ExpDigits
                 Case Is <> 0
-                    For k = 1 To ExpDigitsNum
+                    For k = 1 To ExpDigits
                         ExpBuffer = ExpBuffer & CStr(ExpString(k))
                     Next
                 Case 0
@@ -805,13 +798,10 @@ LostIniFile:
     ''' returns True.
     ''' </summary>
     Public Function CalcBufXfromKeyInput() As Boolean
-        Dim RESULT As Boolean
         Dim KEYVAL As Decimal
         Dim EXPVAL As Decimal
         Dim CheckExp As Decimal
         Dim k As Integer
-        Dim NumDigitsNum As Integer
-        Dim ExpDigitsNum As Integer
 
         On Error GoTo Overflow
         KEYVAL = 0 ' Reset Value
@@ -831,12 +821,10 @@ LostIniFile:
             For k = 1 To DecimalPlace
                 KEYVAL = KEYVAL * 10 + NumString(k)
             Next k
-            NumDigitsNum = NumDigits
-            For k = DecimalPlace + 1 To NumDigitsNum
+            For k = DecimalPlace + 1 To NumDigits
                 KEYVAL = KEYVAL + (NumString(k)) / CDec(10 ^ (k - DecimalPlace))
             Next
-            ExpDigitsNum = ExpDigits
-            For k = 1 To ExpDigitsNum
+            For k = 1 To ExpDigits
                 EXPVAL = EXPVAL * 10 + ExpString(k)
             Next
             ' More than 28 integer digits after shifting would exceed Decimal's range (about
@@ -867,14 +855,12 @@ LostIniFile:
             RegY = RegX
             RegX = BufX
         End If
-        RESULT = False ' Error Flag
-        Return RESULT
+        Return False
 Overflow:
         BufX = 0
         RegX = 0
         OverFlowFlag = True
-        RESULT = True
-        Return RESULT
+        Return True
     End Function
 #End Region
 
@@ -1515,7 +1501,6 @@ Overflow:
     ''' </summary>
     Public Function RecallOp(ByVal RegN As Decimal, ByVal Num As Decimal, ByVal Op As Integer) As Boolean
         On Error GoTo Overflow
-        Dim TempNum As Decimal = Num
         Select Case Op
             Case 1
                 If OverFlowFlag = False Then
@@ -1545,7 +1530,7 @@ Overflow:
         ShowResult()
         Exit Function
 Overflow:
-        RegX = TempNum
+        RegX = Num
         Display.Text = "OVERFLOW!"
         OverFlowFlag = True
         EnterKeyFlag = True
