@@ -923,7 +923,7 @@ Overflow:
                 If n >= 7 Then
                     n = 7
                     DisplayDecPlaces = n - 1
-                    DecSpace.Value = Format(DisplayDecPlaces, "")
+                    DecSpace.Value = DisplayDecPlaces
                 End If
                 ' Zero needs its own branch, because the exponent search below would never end for
                 ' it.
@@ -957,9 +957,9 @@ Overflow:
                                 RRDecimal = New String("0", DisplayDecPlaces)
                                 Select Case BufX < 0
                                     Case False
-                                        Display.Text = Format(("1." & RRDecimal), "") & "E+3"
+                                        Display.Text = "1." & RRDecimal & "E+3"
                                     Case True
-                                        Display.Text = Format(("-1." & RRDecimal), "") & "E+3"
+                                        Display.Text = "-1." & RRDecimal & "E+3"
                                 End Select
                             Else
                                 Display.Text = Format(BufXNum, "#,##0") & ".E+" & Format((ExpCount - 1) * 3, "")
@@ -976,10 +976,10 @@ Overflow:
                                 RRDecimal = New String("0", DisplayDecPlaces)
                                 Select Case BufX < 0
                                     Case False
-                                        Display.Text = Format(("1." & RRDecimal), "") _
+                                        Display.Text = "1." & RRDecimal _
                                         & "E+" & Format(ExpCount * 3, "")
                                     Case True
-                                        Display.Text = Format(("-1." & RRDecimal), "") _
+                                        Display.Text = "-1." & RRDecimal _
                                         & "E+" & Format(ExpCount * 3, "")
                                 End Select
                             Else
@@ -1026,9 +1026,9 @@ Overflow:
                                     RRDecimal = New String("0", DisplayDecPlaces)
                                     Select Case BufX < 0
                                         Case False
-                                            Display.Text = Format(("1." & RRDecimal), "") & "E+0"
+                                            Display.Text = "1." & RRDecimal & "E+0"
                                         Case True
-                                            Display.Text = Format(("-1." & RRDecimal), "") & "E+0"
+                                            Display.Text = "-1." & RRDecimal & "E+0"
                                     End Select
                                 End If
                             Else
@@ -1049,17 +1049,17 @@ Overflow:
                                     RRDecimal = New String("0", DisplayDecPlaces)
                                     Select Case BufX < 0
                                         Case False
-                                            Display.Text = Format(("1." & RRDecimal), "") & "E-" & Format((ExpCount - 1) * 3, "")
+                                            Display.Text = "1." & RRDecimal & "E-" & Format((ExpCount - 1) * 3, "")
                                         Case True
-                                            Display.Text = Format(("-1." & RRDecimal), "") & "E-" & Format((ExpCount - 1) * 3, "")
+                                            Display.Text = "-1." & RRDecimal & "E-" & Format((ExpCount - 1) * 3, "")
                                     End Select
                                 Else
                                     RRDecimal = New String("0", DisplayDecPlaces)
                                     Select Case BufX < 0
                                         Case False
-                                            Display.Text = Format(("1." & RRDecimal), "") & "E+" & Format((ExpCount - 1) * 3, "")
+                                            Display.Text = "1." & RRDecimal & "E+" & Format((ExpCount - 1) * 3, "")
                                         Case True
-                                            Display.Text = Format(("-1." & RRDecimal), "") & "E+" & Format((ExpCount - 1) * 3, "")
+                                            Display.Text = "-1." & RRDecimal & "E+" & Format((ExpCount - 1) * 3, "")
                                     End Select
                                 End If
                             Else
