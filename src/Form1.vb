@@ -684,9 +684,7 @@ LostIniFile:
                     End If
                 Next
             End If
-            If MinusSignFlag = False Then
-                DisplayBuffer = "" & DisplayBuffer
-            ElseIf MinusSignFlag = True Then
+            If MinusSignFlag = True Then
                 DisplayBuffer = "-" & DisplayBuffer
             End If
             ' Keeps X equal to what is shown after every key.
@@ -725,9 +723,7 @@ LostIniFile:
                     End If
                 Next
             End If
-            If MinusSignFlag = False Then
-                DisplayBuffer = "" & DisplayBuffer
-            ElseIf MinusSignFlag = True Then
+            If MinusSignFlag = True Then
                 DisplayBuffer = "-" & DisplayBuffer
             End If
             If ExpMinusSignFlag = False Then
@@ -834,9 +830,7 @@ LostIniFile:
             If CheckExp > 28 Then
                 GoTo Overflow
             End If
-            If ExpMinusSignFlag = False Then
-                EXPVAL = EXPVAL
-            ElseIf ExpMinusSignFlag = True Then
+            If ExpMinusSignFlag = True Then
                 EXPVAL = 0 - EXPVAL
             End If
             KEYVAL = KEYVAL * CDec(10 ^ EXPVAL)
@@ -1438,15 +1432,9 @@ Overflow:
     ''' </summary>
     Public Function Recall() As Boolean
         Display.Text = "RCL _"
-        If EnterKeyFlag = False Then
-            LastX = RegX
-            RegX = BufX
-            EnterKeyFlag = True
-        ElseIf EnterKeyFlag = True Then
-            LastX = RegX
-            RegX = BufX
-            EnterKeyFlag = True
-        End If
+        LastX = RegX
+        RegX = BufX
+        EnterKeyFlag = True
     End Function
 
     ''' <summary>
