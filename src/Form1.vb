@@ -865,7 +865,7 @@ Overflow:
     Public Function ShowResult() As Boolean
         Dim n As Integer
         Dim CheckDec As Decimal
-        Dim Rdecimal As Double
+        Dim GroupScale As Double
         Dim BufXNum As Decimal
         Dim DecSpaceNum As Decimal
         Dim DisplayBuffer As String
@@ -928,16 +928,16 @@ Overflow:
                     RRBufXNum = System.Math.Abs(BufX)
                     If RRBufXNum >= 1 Then
                         ExpCount = 0
-                        Rdecimal = 10 ^ (ExpCount * 3)
+                        GroupScale = 10 ^ (ExpCount * 3)
                         ' Finds the smallest ExpCount with |x| < 1000^ExpCount, then divides by
                         ' the group below it, so the mantissa lies in [1, 1000). Example: 12345
                         ' gives ExpCount 2, mantissa 12.345 and exponent 3.
-                        Do While System.Math.Abs(BufX) >= Rdecimal
+                        Do While System.Math.Abs(BufX) >= GroupScale
                             ExpCount = ExpCount + 1
-                            Rdecimal = 10 ^ (ExpCount * 3)
+                            GroupScale = 10 ^ (ExpCount * 3)
                         Loop
-                        Rdecimal = 10 ^ ((ExpCount - 1) * 3)
-                        BufXNum = BufX / Rdecimal
+                        GroupScale = 10 ^ ((ExpCount - 1) * 3)
+                        BufXNum = BufX / GroupScale
                         IntString = CStr(System.Math.Abs(Fix(BufXNum)))
                         IntLen = Microsoft.VisualBasic.Len(IntString)
                         ' When the mantissa's integer part is longer than n digits, it is rounded
@@ -999,13 +999,13 @@ Overflow:
                         ' boundary such as 0.001 gives mantissa 1000, which the checks below
                         ' handle.
                         ExpCount = 0
-                        Rdecimal = 10 ^ -(ExpCount * 3)
-                        Do While (System.Math.Abs(BufX) <= Rdecimal)
+                        GroupScale = 10 ^ -(ExpCount * 3)
+                        Do While (System.Math.Abs(BufX) <= GroupScale)
                             ExpCount = ExpCount + 1
-                            Rdecimal = 10 ^ -(ExpCount * 3)
+                            GroupScale = 10 ^ -(ExpCount * 3)
                         Loop
-                        Rdecimal = 10 ^ (ExpCount * 3)
-                        BufXNum = BufX * Rdecimal
+                        GroupScale = 10 ^ (ExpCount * 3)
+                        BufXNum = BufX * GroupScale
                         IntString = CStr(System.Math.Abs(Fix(BufXNum)))
                         IntLen = Microsoft.VisualBasic.Len(IntString)
                         If IntLen > n Then
